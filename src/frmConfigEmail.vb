@@ -59,6 +59,30 @@ Public Class frmConfigEmail
         End If
     End Sub
 
+    ''' <summary>
+    ''' Fills the boxes and the public/private choice from the stored account, the reverse of cmdOk_Click.
+    ''' </summary>
+    Private Sub frmConfigEmail_Load(sender As Object, e As EventArgs)
+        Dim tr As DataTableReader = cBD.ConsultaBD_DataTableReader("select * from configemail")
+        If tr.Read Then
+            txtUsuario.Text = IIf(IsDBNull(tr("usuario")), "", tr("usuario"))
+            txtContraseña.Text = IIf(IsDBNull(tr("clave")), "", tr("clave"))
+            optPrivado.Checked = tr("hospedado").ToString = "1"
+            optPublico.Checked = Not optPrivado.Checked
+        End If
+        tr = cBD.ConsultaBD_DataTableReader("select * from configservidor")
+        If tr.Read Then txtServidor.Text = IIf(IsDBNull(tr("Servidor")), "", tr("Servidor"))
+    End Sub
+
+    ''' <summary>
+    ''' A public server's box is hidden, so while Público is chosen the server follows the account's domain.
+    ''' </summary>
+    Private Sub txtUsuario_TextChanged(sender As Object, e As EventArgs)
+        If optPublico.Checked And txtUsuario.Text.Contains("@") Then
+            txtServidor.Text = "smtp." & txtUsuario.Text.Substring(txtUsuario.Text.IndexOf("@") + 1)
+        End If
+    End Sub
+
     Private Sub cmdOk_Click(sender As Object, e As EventArgs) Handles Button1.Click
 
         Dim servidor As Boolean

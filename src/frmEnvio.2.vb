@@ -15,19 +15,10 @@ Partial Public Class frmEnvio
     Dim recordar As String
     Dim id_usuario As String
     ''' <summary>
-    ''' Groups are cut from this list in order, starting at index conta_envio.
-    ''' </summary>
-    Dim destinatarios As List(Of String)
-    Dim adjuntos As List(Of String)
-    ''' <summary>
     ''' Number of recipients already handed to a send; tmrEnvios compares it with
-    ''' destinatarios.Count to decide when to stop.
+    ''' ListaDirecciones.Count to decide when to stop.
     ''' </summary>
     Dim conta_envio As Integer
-    ''' <summary>
-    ''' Lists of this size or shorter go out in a single send.
-    ''' </summary>
-    Dim num_por_grupo As Integer
     Dim miEnvio As Envio
 
 #End Region
@@ -89,8 +80,8 @@ Partial Public Class frmEnvio
             cmdConfirmar.Visible = False
             Button3.Visible = False
 
-            ' This path sends the raw address text, not the entries of destinatarios.
-            If destinatarios.Count <= num_por_grupo Then
+            ' This path sends the raw address text, not the entries of ListaDirecciones.
+            If ListaDirecciones.Count <= cMaxMailMinute Then
                 ' Si los destinatarios caben en un grupo, se envían todos juntos
                 Enviar(txtDirecciones.Text, True)
             Else
@@ -110,7 +101,7 @@ Partial Public Class frmEnvio
     Private Sub enviar(ByVal Correos As String, Optional ShowWait As Boolean = True)
 
         miEnvio = New Envio(txtNomRemitente.Text, smtp, recordar, id_usuario,
-                                            txtAsunto.Text, txtMensaje.Text, Correos, adjuntos)
+                                            txtAsunto.Text, txtMensaje.Text, Correos, ListaAdjuntos)
 
         ' Enviar runs off the UI thread and uses the form values that were read when miEnvio was
         ' constructed.
@@ -147,7 +138,7 @@ Partial Public Class frmEnvio
     Private Sub tmrEnvios_Tick(sender As Object, e As EventArgs) Handles tmrEnvios.Tick
         ' After every recipient has been handed to a send, stops both timers and shows the
         ' finished state.
-        If conta_envio >= destinatarios.Count Then
+        If conta_envio >= ListaDirecciones.Count Then
             tmrEnvios.Enabled = False
             frEspera.Visible = False
             tmrEspera.Enabled = False
@@ -164,11 +155,11 @@ Partial Public Class frmEnvio
         Dim cadenadirecciones As String = ""
         Dim contador As Integer = 0
 
-        ' Takes up to num_por_grupo addresses from conta_envio on; with 120 recipients and groups
+        ' Takes up to cMaxMailMinute addresses from conta_envio on; with 120 recipients and groups
         ' of 50, successive calls take 50, 50 and then 20. Callers reach this only with at least
         ' one address left, so the trailing semicolon always exists to cut.
-        Do Until contador >= num_por_grupo Or (conta_envio + contador) >= destinatarios.Count
-            cadenadirecciones &= destinatarios(conta_envio + contador) & ";"
+        Do Until contador >= cMaxMailMinute Or (conta_envio + contador) >= ListaDirecciones.Count
+            cadenadirecciones &= ListaDirecciones(conta_envio + contador) & ";"
             contador += 1
         Loop
         ' Quito el último punto y coma
@@ -180,18 +171,26 @@ Partial Public Class frmEnvio
 
         conta_envio += contador
 
-        lblCuentaEnvios.Text = conta_envio & " de " & destinatarios.Count
-        lblTiempoEspera.Text = segundos_para_terminar()
+        lblCuentaEnvios.Text = conta_envio & " de " & ListaDirecciones.Count
+        lblTiempoEspera.Text = Calcular_TiempoEnvios()
     End Sub
 
     Private Sub cmdBorrarArchivo_Click(sender As Object, e As EventArgs) Handles cmdBorrarArchivo.Click
-        adjuntos.Clear()
+        ListaAdjuntos.Clear()
         lblNomAdjuntos.Text = ""
         cmdBorrarArchivo.Visible = False
     End Sub
 
     Private Sub txtUsuario_TextChanged(sender As Object, e As EventArgs) Handles txtUsuario.TextChanged
         lblCorreo.Text = txtUsuario.Text
+    End Sub
+
+    ''' <summary>
+    ''' Looks up the sender's user id and SMTP host for the account read by DatosAcceso.
+    ''' </summary>
+    Private Sub HabilitarUsuario(ByVal cuenta As String)
+        c_conn = objConexion
+        obtener_datos_correos(cuenta)
     End Sub
 
     Private Sub obtener_datos_correos(ByVal cuenta_utiliza As String)

@@ -28,7 +28,7 @@ Partial Public Class frmEnvio
     Friend WithEvents BotonAyuda1 As BotonAyuda.BotonAyuda
     Friend WithEvents mThreadCarga As Threading.Thread
 
-    Private Sub FrmEnvio1_Load(sender As Object, e As EventArgs)
+    Private Sub FrmEnvio1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The connection is created before DatosAcceso runs because that method queries the
         ' database through objConexion.
         objConexion = New Utilidades.ConexionBD(ConexionBD)
@@ -36,12 +36,12 @@ Partial Public Class frmEnvio
         ' When no stored credentials exist, the values returned by the dialog fill the shared mail
         ' fields; any result other than OK closes the form.
         If DatosAcceso() = False Then
-            Dim frmCambioEmail As New frmConfigEmail(ConexionBD, Usuario, NomAplicacion, objAyuda, IconoApp, True)
+            Dim frmCambioEmail As New frmConfigEmail(ConexionBD, frm.c_disco, frm.c_proc, objAyuda, frm.c_idioma, True)
             Select Case frmCambioEmail.ShowDialog()
                 Case DialogResult.OK
-                    mailUsuario = frmCambioEmail.PasswordResult
-                    mailContraseña = frmCambioEmail.cPasswordResult
-                    mailDirecEmisor = frmCambioEmail.NomDirectoriResult
+                    mailUsuario = frmCambioEmail.miUsuario
+                    mailContraseña = frmCambioEmail.miClave
+                    mailDirecEmisor = frmCambioEmail.miServidor
                     txtRemitente.Text = mailUsuario
                 Case Else
                     cmd_Salir_Click(cmd_Salir, Nothing)
@@ -120,12 +120,12 @@ Partial Public Class frmEnvio
             ' doubled before the text is placed in the SQL.
             If rwUsuario.Read Then
                 'Actualizamos la contraseña y el usuario
-                Dim campos As String = "password = '" & Replace(txtUsuario.Text, "'", "''") & "'"
-                campos = campos & ", direcEmisor = '" & Replace(txtContraseña.Text, "'", "''") & "'"
+                Dim campos As String = "password = '" & Replace(txtContraseña.Text, "'", "''") & "'"
+                campos = campos & ", direcEmisor = '" & Replace(txtUsuario.Text, "'", "''") & "'"
                 Dim cWhere As String = ""
                 objConexion.Update_BD_Local("emails_credenciales", campos, "", False, cWhere, False, "", "", "", 0)
             Else
-                objConexion.GrabacionBD("Insert into emails_credenciales (numColab,password,direcEmisor) values ('" & Replace(txtUsuario.Text, "'", "''") & "','','" & Replace(txtContraseña.Text, "'", "''") & "')")
+                objConexion.GrabacionBD("Insert into emails_credenciales (numColab,password,direcEmisor) values ('','" & Replace(txtContraseña.Text, "'", "''") & "','" & Replace(txtUsuario.Text, "'", "''") & "')")
             End If
             mailUsuario = txtUsuario.Text
             mailContraseña = txtContraseña.Text
@@ -222,7 +222,7 @@ Partial Public Class frmEnvio
         ' The timer interval in milliseconds is divided by 1000 and then by 60; for example, 60000
         ' ms gives 1.
         Dim tmpMlSeg As Double = (tmrEnvios.Interval / 1000) / 60
-        Dim restantes As Integer = listaDirecciones.Count - indEnviados
+        Dim restantes As Integer = listaDirecciones.Count - conta_envio
         ' Batches are computed as remaining addresses over the per-minute limit, then scaled by
         ' the value above; for example, 250 remaining with a limit of 50 and an interval of 60000
         ' gives 5.
