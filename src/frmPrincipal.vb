@@ -371,7 +371,7 @@ Public Class frmPrincipal
             _codigosOK = True
         End If
 
-        ' The count is compared inside the condition and grouped by codCliPot; _join is passed to
+        ' Grouped by codCliPot, the visit count is compared in the HAVING; _join is passed to
         ' frmListadoClientes with it.
         If optVisitas.Checked = True Then
             If txtVisitas.Text.Length > 0 Then
@@ -379,13 +379,13 @@ Public Class frmPrincipal
                 _where = "visitasCli in ('0','1','2','3','4')"
                 If optVistasMayor.Checked = True Then
                     filtro = " con más de " & txtVisitas.Text & " visitas"
-                    _where = _where & " and Count(*)" & ">" & Str(Val(txtVisitas.Text))
+                    _where = _where & " group by codCliPot having Count(*)" & ">" & Str(Val(txtVisitas.Text))
                 Else
                     filtro = " con menos de " & txtVisitas.Text & " visitas"
-                    _where = _where & " and Count(*)" & "<" & Str(Val(txtVisitas.Text))
+                    _where = _where & " group by codCliPot having Count(*)" & "<" & Str(Val(txtVisitas.Text))
 
                 End If
-                _where = _where & " group by codCliPot order by codCliPot asc;"
+                _where = _where & " order by codCliPot asc;"
 
                 _codigosOK = True
             Else
@@ -397,7 +397,7 @@ Public Class frmPrincipal
         ' The main form is hidden while the list runs as a modal dialog, then shown again.
         If _codigosOK = True Then
             Me.Hide()
-            Dim x As New frmListadoClientes(_where, _filtro, _join, filtro)
+            Dim x As New frmListadoClientes(IIf(_join, SQL_VISITAS, SQL_CLIENTES) & _where, _filtro, _join, filtro)
             x.ShowDialog()
             Me.Show()
         End If
