@@ -5,15 +5,13 @@ Imports System.Net
 Imports System.Net.Mail
 
 Public Class Envio
-    Private ReadOnly nomRemitente, smtp, recordar, id_usuario, asunto, mensaje, correos As String
+    Private ReadOnly nomRemitente, smtp, asunto, mensaje, correos As String
     Private ReadOnly adjuntos As List(Of String)
 
     Public Sub New(ByVal nomRemitente As String, ByVal smtp As String, ByVal recordar As String, ByVal id_usuario As String,
                    ByVal asunto As String, ByVal mensaje As String, ByVal correos As String, ByVal adjuntos As List(Of String))
         Me.nomRemitente = nomRemitente
         Me.smtp = smtp
-        Me.recordar = recordar
-        Me.id_usuario = id_usuario
         Me.asunto = asunto
         Me.mensaje = mensaje
         Me.correos = correos
