@@ -70,8 +70,10 @@ Partial Public Class frmPrincipal
     Private Const desEmp As String = "desEmp"
     ''' <summary>The list's query: its six columns, before the conditions that frmPrincipal adds.
     ''' cmdSoloValidos turns ('todos') into ('x'), keeping only e-mails marked valid.</summary>
-    Private Const SQL_CLIENTES As String = "select codCliPot as CodigoCliente, nombre as Nombre, apellidos as Apellidos, email as Email, TotFacCli as Importe, 0 as Visitas from clientes where ('todos') in ('todos', emailValido) and "
-    Private Const SQL_VISITAS As String = "select codCliPot as CodigoCliente, nombre as Nombre, apellidos as Apellidos, email as Email, TotFacCli as Importe, Count(*) as Visitas from clientes inner join visitas on codCliVis = codCliPot where ('todos') in ('todos', emailValido) and "
+    Private Const COLUMNAS As String = "select codCliPot as CodigoCliente, nombre as Nombre, apellidos as Apellidos, email as Email, TotFacCli as Importe, "
+    Private Const SOLO_VALIDOS As String = " where ('todos') in ('todos', emailValido) and "
+    Private Const SQL_CLIENTES As String = COLUMNAS & "0 as Visitas from clientes" & SOLO_VALIDOS
+    Private Const SQL_VISITAS As String = COLUMNAS & "Count(*) as Visitas from clientes inner join visitas on codCliVis = codCliPot" & SOLO_VALIDOS
 
     Private Conexion, conexionInformes As OleDbConnection
     Private disco, procesador, idiomaResourced, prempre, nombreBD, nombreEmpresa As String

@@ -123,8 +123,7 @@ Namespace Global.System.Data.OleDb
     Friend Class FuncionMes
         Inherits SqliteFunction
         Public Overrides Function Invoke(ByVal args() As Object) As Object
-            Dim fecha As Date? = LeerFecha(args(0))
-            Return If(fecha.HasValue, CObj(fecha.Value.Month), DBNull.Value)
+            Return ParteDeFecha(args(0), Function(fecha) fecha.Month)
         End Function
     End Class
 
@@ -133,18 +132,18 @@ Namespace Global.System.Data.OleDb
     Friend Class FuncionDia
         Inherits SqliteFunction
         Public Overrides Function Invoke(ByVal args() As Object) As Object
-            Dim fecha As Date? = LeerFecha(args(0))
-            Return If(fecha.HasValue, CObj(fecha.Value.Day), DBNull.Value)
+            Return ParteDeFecha(args(0), Function(fecha) fecha.Day)
         End Function
     End Class
 
     Friend Module FechasIso
-        Friend Function LeerFecha(ByVal valor As Object) As Date?
-            If TypeOf valor Is Date Then Return CDate(valor)
+        ''' <summary>The part of a date held as ISO text, or NULL when it holds none.</summary>
+        Friend Function ParteDeFecha(ByVal valor As Object, ByVal parte As Func(Of Date, Integer)) As Object
+            If TypeOf valor Is Date Then Return parte(CDate(valor))
             Dim fecha As Date
             If valor IsNot Nothing AndAlso Not IsDBNull(valor) AndAlso
-               Date.TryParse(valor.ToString, CultureInfo.InvariantCulture, DateTimeStyles.None, fecha) Then Return fecha
-            Return Nothing
+               Date.TryParse(valor.ToString, CultureInfo.InvariantCulture, DateTimeStyles.None, fecha) Then Return parte(fecha)
+            Return DBNull.Value
         End Function
     End Module
 
