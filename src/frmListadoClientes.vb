@@ -178,6 +178,7 @@ Public Class frmListadoClientes
     ''' Only rows with "X" stay visible. Ticks are kept, so copy and send still see the same rows.
     ''' </summary>
     Private Sub cmdMostrarSeleccionados_Click(sender As Object, e As EventArgs) Handles cmdMostrarSeleccionados.Click
+        Me.grid_Clientes.CurrentCell = (From fila As DataGridViewRow In Me.grid_Clientes.Rows Where fila.Cells("Enviar").Value = "X" Select fila.Cells("Enviar")).FirstOrDefault
         For Each fila As DataGridViewRow In Me.grid_Clientes.Rows
             If fila.Cells("Enviar").Value = "X" Then
                 fila.Visible = True

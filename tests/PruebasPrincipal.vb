@@ -112,6 +112,7 @@ Public Class PruebasPrincipal
                     Assert.True(lista.cmdEnviarEmail.Visible)
                     Llamar(lista, "cmdCopiarEmails_Click")
                     Assert.Equal("luis@ejemplo.es", lista.txtSeleccionados.Text)
+                    lista.grid_Clientes.CurrentCell = lista.grid_Clientes.Rows(0).Cells("Nombre")
                     Llamar(lista, "cmdMostrarSeleccionados_Click")
                     Assert.Equal("2", visibles(lista))
                     Llamar(lista, "cmdMostrarTodos_Click_1")
