@@ -1,8 +1,8 @@
 ' Confirms and sends one message through an Envio object that runs on a background thread. The
 ' addresses go either in one send or in groups paced by a timer. When confirm is clicked with the
 ' conditions box ticked, a short list is sent at once. A longer list starts tmrEnvios, whose ticks
-' call realizarEnvio until the running count conta_envio reaches the recipient total. Each send
-' waits in a DoEvents loop until its thread ends, and whether lblFin is visible decides what
+' call realizarEnvio until the running count conta_envio reaches the recipient total. The single
+' send waits in a DoEvents loop until its thread ends, and whether lblFin is visible decides what
 ' Button3 does. The sender's user id and SMTP host come from a database lookup on the account
 ' address.
 Partial Public Class frmEnvio
@@ -165,9 +165,9 @@ Partial Public Class frmEnvio
         ' Quito el último punto y coma
         cadenadirecciones = cadenadirecciones.Substring(0, (cadenadirecciones.Length - 1))
 
-        ' Blocks until this group's thread ends, so the count and labels update only after the
-        ' send.
-        Enviar(cadenadirecciones)
+        ' Waits for no thread: tmrEnvios paces the groups, and its tick after the last group
+        ' shows the finished state, so no tick can resend a group that is still going out.
+        Enviar(cadenadirecciones, False)
 
         conta_envio += contador
 

@@ -25,7 +25,7 @@ Public Class PruebasEnvio
     End Sub
 
     ''' <summary>Writes subject and message, confirms with the conditions ticked and waits for the
-    ''' last group.</summary>
+    ''' last group, with no close button while groups are left; each send outlasts the interval.</summary>
     Private Sub Confirmar(envio As frmEnvio, Optional adjunto As String = Nothing)
         envio.txtNomRemitente.Text = "Tienda"
         envio.txtAsunto.Text = "Oferta"
@@ -33,9 +33,10 @@ Public Class PruebasEnvio
         If adjunto IsNot Nothing Then Campo(envio, "ListaAdjuntos").Add(adjunto)
         Llamar(envio, "cmdEnviar_Click")
         envio.chkCondiciones.Checked = True
-        envio.tmrEnvios.Interval = 200
+        envio.tmrEnvios.Interval = 20
         Llamar(envio, "cmdConfirmar_Click")
-        Do While envio.tmrEnvios.Enabled
+        Do While envio.tmrEnvios.Enabled OrElse envio.mThreadCarga.IsAlive
+            Assert.False(envio.tmrEnvios.Enabled And envio.Button3.Visible)
             Application.DoEvents()
         Loop
     End Sub
@@ -71,7 +72,7 @@ Public Class PruebasEnvio
                                                                        Assert.Equal("5 de 5", envio.lblCuentaEnvios.Text)
                                                                    End Sub)
                 Dim destinos = From m As Match In Regex.Matches(servidor.Recibido, "^To: (.*)$", RegexOptions.Multiline) Select m.Groups(1).Value.Trim
-                Assert.Equal({"a1@x.es, a2@x.es", "a3@x.es, a4@x.es", "a5@x.es"}, destinos.ToArray)
+                Assert.Equal({"a1@x.es, a2@x.es", "a3@x.es, a4@x.es", "a5@x.es"}, destinos.OrderBy(Function(d) d).ToArray)
             End Using
         Finally
             cMaxMailMinute = 50
