@@ -96,6 +96,7 @@ Public Class frmListadoClientes
         For Each fila As DataGridViewRow In Me.grid_Clientes.Rows
             fila.Cells("Enviar").Value = ""
         Next
+        Me.txtEmailsSeleccionados.Text = "0"
     End Sub
 
     Private Sub txtEmailsSeleccionados_TextChanged(sender As Object, e As EventArgs) Handles txtEmailsSeleccionados.TextChanged

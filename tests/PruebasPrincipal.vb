@@ -130,8 +130,10 @@ Public Class PruebasPrincipal
                     lista.grid_Clientes.Sort(lista.grid_Clientes.Columns("Nombre"), ListSortDirection.Ascending)
                     Assert.Equal("0", lista.txtEmailsSeleccionados.Text)
                     Assert.False(lista.cmdEnviarEmail.Visible)
+                    Llamar(lista, "grid_Clientes_CellClick", lista.grid_Clientes, New DataGridViewCellEventArgs(lista.grid_Clientes.Columns("Enviar").Index, 0))
                     Llamar(lista, "cmdSoloValidos_Click")
                     Assert.Equal("1,2", visibles(lista))
+                    Assert.False(lista.cmdEnviarEmail.Visible)
                 End Sub)
     End Sub
 
