@@ -341,7 +341,7 @@ Public Class frmPrincipal
         End If
 
         ' Month list wraps past 12: 15 Nov to 10 Feb is 3 months, giving "11,12,1,2". Day list
-        ' wraps past 31: 28 Jan to 2 Feb is 5 days, giving "28,29,30,31,1,2". The two lists are
+        ' follows the calendar: 29 Apr to 2 May is 3 days, giving "29,30,1,2". The two lists are
         ' filtered separately.
         If optCumple.Checked = True Then
             Dim mes As Int32
@@ -362,8 +362,7 @@ Public Class frmPrincipal
 
             For kk = 0 To dia
                 Dim numd As Int32
-                numd = dtpDesde.Value.Day + kk
-                If numd > 31 Then numd = dtpDesde.Value.Day + (kk - 31)
+                numd = dtpDesde.Value.AddDays(kk).Day
                 dias = dias & "," & numd
             Next
             dias = Mid(dias, 2)

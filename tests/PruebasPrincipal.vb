@@ -6,7 +6,7 @@ Public Class PruebasPrincipal
     Friend Shared ReadOnly Datos()() As Object = {
         Fila("clientes", 1, "Ana", "Gil", "ana@ejemplo.es", "x", "08001", 100, "1980-12-30", "1"),
         Fila("clientes", 2, "Luis", "Mas", "luis@ejemplo.es", "x", "08002", 500, "1975-01-02", "2"),
-        Fila("clientes", 3, "Eva", "Sol", "eva.ejemplo.es", "", "08001", 50, "1990-06-15", "0"),
+        Fila("clientes", 3, "Eva", "Sol", "eva.ejemplo.es", "", "08001", 50, "1990-07-02", "0"),
         Fila("clientes", 4, "Pau", "Vila", "pau@ejemplo.es", "x", "08001", 900, "1980-12-31", "9"),
         Fila("visitas", 1, "2026-01-10"), Fila("visitas", 1, "2026-02-10"), Fila("visitas", 1, "2026-03-10"),
         Fila("visitas", 2, "2026-01-11"), Fila("visitas", 4, "2026-01-12"), Fila("visitas", 4, "2026-01-13"),
@@ -82,14 +82,17 @@ Public Class PruebasPrincipal
                                        End Sub))
     End Sub
 
-    ''' <summary>From 28 December to 3 January: months 12 and 1, days 28 to 31 and 1 to 3.</summary>
-    <Fact>
-    Sub Cumpleaños_cruza_fin_de_mes_y_de_año()
-        Assert.Equal("1,2", Filtrar(Sub(p)
-                                        Elegir(p, "optCumple")
-                                        p.dtpDesde.Value = New Date(2026, 12, 28)
-                                        p.dtpHasta.Value = New Date(2027, 1, 3)
-                                    End Sub))
+    ''' <summary>From 28 December to 3 January: months 12 and 1, days 28 to 31 and 1 to 3; from
+    ''' 29 June to 2 July, June's 30 days end the first month.</summary>
+    <Theory>
+    <InlineData("2026-12-28", "2027-01-03", "1,2")>
+    <InlineData("2026-06-29", "2026-07-02", "3")>
+    Sub Cumpleaños_cruza_fin_de_mes_y_de_año(desde As String, hasta As String, esperado As String)
+        Assert.Equal(esperado, Filtrar(Sub(p)
+                                           Elegir(p, "optCumple")
+                                           p.dtpDesde.Value = Date.Parse(desde)
+                                           p.dtpHasta.Value = Date.Parse(hasta)
+                                       End Sub))
     End Sub
 
     <Theory>
