@@ -87,7 +87,7 @@ Public Class frmConfigEmail
 
         Dim servidor As Boolean
 
-        If txtUsuario.Text.Length > 0 And txtContraseña.Text.Length > 0 And txtServidor.Text.Length > 0 Then
+        If txtUsuario.Text.Length > 0 And txtContraseña.Text.Length > 0 And (txtServidor.Text.Length > 0 Or optPublico.Checked) Then
 
             servidor = optPublico.Checked
 

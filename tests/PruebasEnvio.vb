@@ -89,7 +89,7 @@ Public Class PruebasEnvio
     End Sub
 
     ''' <summary>With no credentials frmEnvio asks frmConfigEmail; the panel saves others; both are
-    ''' read back on the next open.</summary>
+    ''' read back on the next open; a public account saves with its hidden server box empty.</summary>
     <Fact>
     Sub Cuenta_y_credenciales_se_guardan_y_se_leen()
         NuevaBase()
@@ -119,7 +119,12 @@ Public Class PruebasEnvio
                             Assert.Equal("clave", c.txtContraseña.Text)
                             Assert.Equal("smtp.ejemplo.es", c.txtServidor.Text)
                             Assert.True(c.optPublico.Checked)
+                            c.optPrivado.Checked = True
+                            c.txtServidor.Text = ""
+                            c.optPublico.Checked = True
+                            Llamar(c, "cmdOk_Click")
                         End Sub)
+        Assert.Equal("tienda@ejemplo.es", cuenta.miUsuario)
     End Sub
 
     ''' <summary>Groups left over the per-minute limit, one group per timer interval, as hh:mm.</summary>
