@@ -177,10 +177,9 @@ Partial Public Class frmEnvio
         OpenFileDialog1.Filter = "Tots" & "|*.*"
         OpenFileDialog1.FilterIndex = 1
 
-        Call OpenFileDialog1.ShowDialog()
+        ' A cancelled dialog adds nothing, even when FileName still holds an earlier choice.
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
-        ' A dialog cancelled before any file was ever chosen leaves FileName empty, and nothing is
-        ' added.
         If OpenFileDialog1.FileName = "" Then
             Exit Sub
         End If

@@ -30,7 +30,14 @@ Public Class PruebasEnvio
         envio.txtNomRemitente.Text = "Tienda"
         envio.txtAsunto.Text = "Oferta"
         envio.txtMensaje.Text = "Hola a todos"
-        If adjunto IsNot Nothing Then Campo(envio, "ListaAdjuntos").Add(adjunto)
+        If adjunto IsNot Nothing Then
+            ' Chosen once in the dialog; the dialog opened again is cancelled.
+            Campo(envio, "ListaAdjuntos").Add(adjunto)
+            envio.OpenFileDialog1.FileName = adjunto
+            Using Vigilar(Sub(f) If f IsNot envio Then f.Close())
+                Llamar(envio, "cmdAdjuntarArchivo_Click")
+            End Using
+        End If
         Llamar(envio, "cmdEnviar_Click")
         envio.chkCondiciones.Checked = True
         envio.tmrEnvios.Interval = 20
@@ -57,7 +64,7 @@ Public Class PruebasEnvio
             Assert.Contains("To: a@uno.es, b@dos.es, c@tres.es", recibido)
             Assert.Contains("Subject: Oferta", recibido)
             Assert.Contains("Hola a todos", recibido)
-            Assert.Contains("filename=adjunto.txt", recibido)
+            Assert.Equal(1, Regex.Matches(recibido, "filename=adjunto.txt").Count)
         End Using
     End Sub
 
