@@ -182,15 +182,15 @@ Public Class frmPrincipal
     End Sub
 
     ''' <summary>
-    ''' Reads the first row of varempresa; an empty table leaves both values unchanged. decimales is
-    ''' later passed to textoNumerico for txtConsumo.
+    ''' Reads the first row of varempresa; an empty table leaves both values unchanged. decimales,
+    ''' the two decimals of an amount, is later passed to textoNumerico for txtConsumo.
     ''' </summary>
     Public Sub CargarDatosIniciales()
         Dim tr As DataTableReader
         tr = Me.c.ConsultaBD_DataTableReader("select * from varempresa")
         If tr.Read Then
             nombreEmpresa = IIf(IsDBNull(tr(desEmp)), "", tr(desEmp))
-            decimales = IIf(IsDBNull(tr("inicioejercicio")), 430, tr("inicioejercicio"))
+            decimales = 2
         End If
     End Sub
 #End Region

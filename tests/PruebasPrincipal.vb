@@ -10,7 +10,7 @@ Public Class PruebasPrincipal
         Fila("clientes", 4, "Pau", "Vila", "pau@ejemplo.es", "x", "08001", 900, "1980-12-31", "9"),
         Fila("visitas", 1, "2026-01-10"), Fila("visitas", 1, "2026-02-10"), Fila("visitas", 1, "2026-03-10"),
         Fila("visitas", 2, "2026-01-11"), Fila("visitas", 4, "2026-01-12"), Fila("visitas", 4, "2026-01-13"),
-        Fila("emails_credenciales", "", "clave", "tienda@ejemplo.es")}
+        Fila("emails_credenciales", "", "clave", "tienda@ejemplo.es"), Fila("varempresa", "Tienda", 1)}
 
     Private mensajes As Integer
     Private direcciones As String
@@ -68,16 +68,23 @@ Public Class PruebasPrincipal
         Assert.Empty(Application.OpenForms.OfType(Of frmPrincipal))
     End Sub
 
+    ''' <summary>After the load, the consumption is typed key by key through the box's rules.</summary>
     <Theory>
     <InlineData("optTodos", "", "1,2,3")>
     <InlineData("optCP", "08001", "1,3")>
-    <InlineData("optConsumo", "100", "1,2")>
+    <InlineData("optConsumo", "100,01", "2")>
     <InlineData("optVisitas", "1", "1")>
     Sub Cada_opcion_lista_los_clientes_que_cumplen(opcion As String, valor As String, esperado As String)
         Assert.Equal(esperado, Filtrar(Sub(p)
+                                           Llamar(p, "frmVisitantes_Load")
                                            Elegir(p, opcion)
                                            p.txtCP.Text = valor
-                                           p.txtConsumo.Text = valor
+                                           For Each tecla As Char In valor
+                                               Dim pulsacion As New KeyPressEventArgs(tecla)
+                                               p.txtConsumo.SelectionStart = p.txtConsumo.TextLength
+                                               Llamar(p, "txtNumerico_KeyPress", p.txtConsumo, pulsacion)
+                                               If pulsacion.KeyChar <> Chr(0) Then p.txtConsumo.Text &= pulsacion.KeyChar
+                                           Next
                                            p.txtVisitas.Text = valor
                                        End Sub))
     End Sub
