@@ -127,6 +127,7 @@ Partial Public Class frmEnvio
             Else
                 objConexion.GrabacionBD("Insert into emails_credenciales (numColab,password,direcEmisor) values ('','" & Replace(txtContraseña.Text, "'", "''") & "','" & Replace(txtUsuario.Text, "'", "''") & "')")
             End If
+            rwUsuario.Close()
             mailUsuario = txtUsuario.Text
             mailContraseña = txtContraseña.Text
             ' The subdomain test comes first, because an address containing it also contains the

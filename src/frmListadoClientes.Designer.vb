@@ -474,7 +474,7 @@ Partial Class frmListadoClientes
         Me.Visitas.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.AllCells
         Me.Visitas.DataPropertyName = "Visitas"
         DataGridViewCellStyle4.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        DataGridViewCellStyle4.Format = "C2"
+        DataGridViewCellStyle4.Format = "N0"
         DataGridViewCellStyle4.NullValue = Nothing
         Me.Visitas.DefaultCellStyle = DataGridViewCellStyle4
         Me.Visitas.FillWeight = 5.0!

@@ -212,6 +212,7 @@ Public Class frmListadoClientes
 
         Dim frm As New frmEnvio(listaCorreos)
         frm.ShowDialog()
+        frm.Dispose()
         Me.Show()
 
     End Sub
@@ -222,7 +223,7 @@ Public Class frmListadoClientes
         If P.cVariablesGlobales.Instancia.IdiomaVariable = ct_Idioma_Español Then
             idayuda = ct_IdAyuda_FacturacionListVentas
         End If
-        P.cVariablesGlobales.Instancia.AyudaImportado.AbrirAyuda(idayuda, Application.StartupPath + "..")
+        P.cVariablesGlobales.Instancia.AyudaImportado.AbrirAyuda(idayuda, Application.StartupPath + "\..")
     End Sub
 
     Private Sub chkMarcarTodos_CheckedChanged(sender As Object, e As EventArgs) Handles chkMarcarTodos.CheckedChanged
