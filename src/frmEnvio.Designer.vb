@@ -757,7 +757,7 @@ Partial Class frmEnvio
         '
         'OpenFileDialog1
         '
-        Me.OpenFileDialog1.FileName = ""
+        Me.OpenFileDialog1.FileName = "OpenFileDialog1"
         '
         'tmrEspera
         '
