@@ -98,7 +98,7 @@ Partial Public Class frmEnvio
 
     End Sub
 
-    Private Sub enviar(ByVal Correos As String, Optional ShowWait As Boolean = True)
+    Private Sub Enviar(ByVal Correos As String, Optional ShowWait As Boolean = True)
 
         miEnvio = New Envio(txtNomRemitente.Text, smtp, recordar, id_usuario,
                                             txtAsunto.Text, txtMensaje.Text, Correos, ListaAdjuntos)

@@ -28,7 +28,7 @@ Partial Public Class frmEnvio
     Friend WithEvents BotonAyuda1 As BotonAyuda.BotonAyuda
     Friend WithEvents mThreadCarga As Threading.Thread
 
-    Private Sub FrmEnvio1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmEnvio_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The connection is created before DatosAcceso runs because that method queries the
         ' database through objConexion.
         objConexion = New Utilidades.ConexionBD(ConexionBD)
@@ -49,7 +49,7 @@ Partial Public Class frmEnvio
         End If
 
         ' The list starts empty on every load, and each attachment chosen later is added to it.
-        listaAdjuntos = New List(Of String)
+        ListaAdjuntos = New List(Of String)
 
         If NomProyecto_Uti.Contains("Admin") Then
             ' In projects whose name contains "Admin", both labels show a different word in place
@@ -187,9 +187,9 @@ Partial Public Class frmEnvio
         Try
 
             Dim nombreArchivo As String = OpenFileDialog1.FileName
-            listaAdjuntos.Add(nombreArchivo)
+            ListaAdjuntos.Add(nombreArchivo)
 
-            ' The label lists file names only, separated by " / ", while listaAdjuntos keeps the
+            ' The label lists file names only, separated by " / ", while ListaAdjuntos keeps the
             ' full paths.
             Me.lblNomAdjuntos.Text = IIf(Me.lblNomAdjuntos.Text.Length > 0, Me.lblNomAdjuntos.Text & " / ", "") & Path.GetFileName(OpenFileDialog1.FileName)
             Me.cmdBorrarArchivo.Visible = True
@@ -207,9 +207,9 @@ Partial Public Class frmEnvio
         frConfirmacionEnvio.Visible = True
         tmrAdvertencias.Enabled = True
 
-        ' The count covers all addresses in listaDirecciones, while the time estimate covers only
+        ' The count covers all addresses in ListaDirecciones, while the time estimate covers only
         ' those not yet sent.
-        lblNumEnvios.Text = listaDirecciones.Count()
+        lblNumEnvios.Text = ListaDirecciones.Count()
         lblTiempoEspera.Text = Calcular_TiempoEnvios()
 
 
@@ -222,7 +222,7 @@ Partial Public Class frmEnvio
         ' The timer interval in milliseconds is divided by 1000 and then by 60; for example, 60000
         ' ms gives 1.
         Dim tmpMlSeg As Double = (tmrEnvios.Interval / 1000) / 60
-        Dim restantes As Integer = listaDirecciones.Count - conta_envio
+        Dim restantes As Integer = ListaDirecciones.Count - conta_envio
         ' Batches are computed as remaining addresses over the per-minute limit, then scaled by
         ' the value above; for example, 250 remaining with a limit of 50 and an interval of 60000
         ' gives 5.
