@@ -76,7 +76,7 @@ Partial Public Class frmPrincipal
     Private Const SQL_VISITAS As String = COLUMNAS & "Count(*) as Visitas from clientes inner join visitas on codCliVis = codCliPot" & SOLO_VALIDOS
 
     Private Conexion, conexionInformes As OleDbConnection
-    Private disco, procesador, idiomaResourced, prempre, nombreBD, nombreEmpresa As String
+    Private disco, procesador, idiomaResourced, pathFicheros, nombreBD, nombreEmpresa As String
     Private colr As Utilidades.Colorear
     Private tamañoVentana As Utilidades.Redimensionar
     Private traductor As Utilidades.Idiomas

@@ -37,7 +37,7 @@ Public Class frmPrincipal
         colr = New Colorear(Conexion, disco, procesador, Reflection.Assembly.GetExecutingAssembly.GetName.Name & modAyuda & Me.GetType.ToString)
         tamañoVentana = tamaño
         idiomaResourced = idiomaTrad
-        prempre = disco & procesador
+        pathFicheros = disco & procesador
 
         ' Only creates conexionInformes; it is not opened here.
         AbroConexionInformes()
@@ -59,7 +59,7 @@ Public Class frmPrincipal
         Conexion = c._conexion
         tamañoVentana = New Redimensionar(Conexion, disco, procesador)
         colr = New Colorear(Conexion, disco, procesador, Reflection.Assembly.GetExecutingAssembly.GetName.Name & modAyuda & Me.Name)
-        prempre = disco & procesador
+        pathFicheros = disco & procesador
 
         nombreBD = obtenerNombreBD()
         idiomaResourced = IDIOMA_ORIGINAL
@@ -171,7 +171,7 @@ Public Class frmPrincipal
 #End Region
 
 #Region "Load de la pantalla y todo lo de inicio"
-    Private Sub frmVisitantes_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmPrincipal_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         c = New ConexionBD(Conexion)
         PantallaInicial() 'Para poner la pantalla muteada
         CargarDatosIniciales() 'Para cargar lo que hay que cargar
@@ -396,8 +396,8 @@ Public Class frmPrincipal
         ' The main form is hidden while the list runs as a modal dialog, then shown again.
         If _codigosOK = True Then
             Me.Hide()
-            Dim x As New frmListadoClientes(IIf(_join, SQL_VISITAS, SQL_CLIENTES) & _where, _filtro, _join, filtro)
-            x.ShowDialog()
+            Dim listado As New frmListadoClientes(IIf(_join, SQL_VISITAS, SQL_CLIENTES) & _where, _filtro, _join, filtro)
+            listado.ShowDialog()
             Me.Show()
         End If
     End Sub
@@ -406,8 +406,8 @@ Public Class frmPrincipal
     ''' sender is an Object, so ForeColor is set through late binding; LostFocus restores the normal
     ''' textbox colour.
     ''' </summary>
-    Private Sub cmdGroep_GotFocus(sender As Object, e As EventArgs) Handles txtVisitas.GotFocus, txtConsumo.GotFocus, txtCP.GotFocus
-        sender.FORECOLOR = colr.ObtenerColor_Foco
+    Private Sub txtFiltro_GotFocus(sender As Object, e As EventArgs) Handles txtVisitas.GotFocus, txtConsumo.GotFocus, txtCP.GotFocus
+        sender.ForeColor = colr.ObtenerColor_Foco
     End Sub
 
     ''' <summary>
@@ -425,8 +425,8 @@ Public Class frmPrincipal
         e.KeyChar = cm.textoNumerico(e.KeyChar, sender, decimales)
     End Sub
 
-    Private Sub txtGroep_LostFocus(sender As Object, e As EventArgs) Handles txtVisitas.LostFocus, txtConsumo.LostFocus, txtCP.LostFocus
-        sender.FORECOLOR = colr.ObtenercolorTextBox
+    Private Sub txtFiltro_LostFocus(sender As Object, e As EventArgs) Handles txtVisitas.LostFocus, txtConsumo.LostFocus, txtCP.LostFocus
+        sender.ForeColor = colr.ObtenercolorTextBox
     End Sub
 
 End Class

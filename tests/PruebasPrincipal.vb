@@ -76,7 +76,7 @@ Public Class PruebasPrincipal
     <InlineData("optVisitas", "1", "1")>
     Sub Cada_opcion_lista_los_clientes_que_cumplen(opcion As String, valor As String, esperado As String)
         Assert.Equal(esperado, Filtrar(Sub(p)
-                                           Llamar(p, "frmVisitantes_Load")
+                                           Llamar(p, "frmPrincipal_Load")
                                            Elegir(p, opcion)
                                            p.txtCP.Text = valor
                                            For Each tecla As Char In valor
