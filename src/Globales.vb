@@ -51,7 +51,7 @@ Namespace P
         Public Idiomas As Utilidades.Idiomas
         Public Idioma, IdiomaVariable, permiso As String
         Public AnchoActual, AltoActual As Double
-        Public obtColorLetraBotonesDesactivado, Auxiliar2 As Color
+        Public obtColorLetraBotonesDesactivado, ColorBotonSalir As Color
     End Class
 End Namespace
 

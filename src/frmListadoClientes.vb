@@ -31,7 +31,7 @@ Public Class frmListadoClientes
         ' verificar los colores obtenidos del fichero xml
         P.cVariablesGlobales.Instancia.obtColorLetraBotonesDesactivado = P.cVariablesGlobales.Instancia.Colorear.Obtenercolorletra
 
-        P.cVariablesGlobales.Instancia.Auxiliar2 = Me.cmd_Salir.FlatAppearance.BorderColor
+        P.cVariablesGlobales.Instancia.ColorBotonSalir = Me.cmd_Salir.FlatAppearance.BorderColor
         sqlselect = _sql
         ' These lookups by name only work after InitializeComponent has built the columns.
         Me.grid_Clientes.Columns("Importe").Visible = importevisible
@@ -192,7 +192,7 @@ Public Class frmListadoClientes
         Me.cmdMostrarTodos.Visible = True
     End Sub
 
-    Private Sub cmdMostrarTodos_Click_1(sender As Object, e As EventArgs) Handles cmdMostrarTodos.Click
+    Private Sub cmdMostrarTodos_Click(sender As Object, e As EventArgs) Handles cmdMostrarTodos.Click
         For Each fila As DataGridViewRow In Me.grid_Clientes.Rows
             fila.Visible = True
         Next
@@ -231,7 +231,7 @@ Public Class frmListadoClientes
             fila.Cells("Enviar").Value = IIf(Me.chkMarcarTodos.Checked, "X", "")
         Next
         If Me.chkMarcarTodos.Checked Then
-            ' RowCount includes rows hidden by the Selecc filter, so every row is ticked and
+            ' RowCount includes rows hidden by the show-ticked filter, so every row is ticked and
             ' counted.
             txtEmailsSeleccionados.Text = Me.grid_Clientes.RowCount
         Else

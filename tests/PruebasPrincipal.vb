@@ -125,7 +125,7 @@ Public Class PruebasPrincipal
                     lista.grid_Clientes.CurrentCell = lista.grid_Clientes.Rows(0).Cells("Nombre")
                     Llamar(lista, "cmdMostrarSeleccionados_Click")
                     Assert.Equal("2", visibles(lista))
-                    Llamar(lista, "cmdMostrarTodos_Click_1")
+                    Llamar(lista, "cmdMostrarTodos_Click")
                     lista.chkMarcarTodos.Checked = True
                     Assert.Equal("3", lista.txtEmailsSeleccionados.Text)
                     Using Vigilar(Sub(f)
