@@ -85,14 +85,14 @@ Public Class frmConfigEmail
 
     Private Sub cmdOk_Click(sender As Object, e As EventArgs) Handles Button1.Click
 
-        Dim servidor As Boolean
+        Dim publico As Boolean
 
         If txtUsuario.Text.Length > 0 And txtContraseña.Text.Length > 0 And (txtServidor.Text.Length > 0 Or optPublico.Checked) Then
 
-            servidor = optPublico.Checked
+            publico = optPublico.Checked
 
             cBD.GrabacionBD("Delete from configemail")
-            cBD.GrabacionBD("INSERT INTO configemail (usuario,clave,hospedado) VALUES ('" & Replace(txtUsuario.Text, "'", "''") & "', '" & Replace(txtContraseña.Text, "'", "''") & "', '" & IIf(servidor, 0, 1) & "')")
+            cBD.GrabacionBD("INSERT INTO configemail (usuario,clave,hospedado) VALUES ('" & Replace(txtUsuario.Text, "'", "''") & "', '" & Replace(txtContraseña.Text, "'", "''") & "', '" & IIf(publico, 0, 1) & "')")
 
             miUsuario = txtUsuario.Text
             miClave = txtContraseña.Text
@@ -129,10 +129,10 @@ Public Class frmConfigEmail
     Private Sub cmdAyuda_Click(sender As Object, e As EventArgs) Handles cmdAyuda.Click
         Me.TopMost = True
 
-        Dim package As String
-        package = ""
-        If frm.IdiomaPrograma = "English" Then package = "English"
-        frm.Ar.AbrirAyuda(package, System.Windows.Forms.Application.StartupPath + "/Ayuda.htm")
+        Dim seccion As String
+        seccion = ""
+        If frm.IdiomaPrograma = "English" Then seccion = "English"
+        frm.Ar.AbrirAyuda(seccion, System.Windows.Forms.Application.StartupPath + "/Ayuda.htm")
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
